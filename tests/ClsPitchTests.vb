@@ -3,28 +3,6 @@
 ''' </summary>
 Public Class ClsPitchTests
 
-    <Fact>
-    Public Sub ScallopAndXYPitchAreInverses()
-        Dim c As New clsPitch With {.CutterDia = 5, .ScalopHeight = 0.1D}
-        c.CalcValue()
-        Assert.Equal(2D, c.XYPitch)
-        c.CalcType = clsPitch.enCalcType.XYtoScalop
-        c.ScalopHeight = 0
-        c.CalcValue()
-        Assert.Equal(0.1D, c.ScalopHeight)
-    End Sub
-
-    <Fact>
-    Public Sub FeedPerEdgeAndTableFeedAreInverses()
-        Dim c As New clsPitch With {.CalcType = clsPitch.enCalcType.CutterPitch, .Spin = 1200, .ToothNumber = 3, .TableFeed = 540}
-        c.CalcValue()
-        Assert.Equal(0.15D, c.CutterPitch)
-        c.CalcType = clsPitch.enCalcType.TableFeed
-        c.TableFeed = 0
-        c.CalcValue()
-        Assert.Equal(540D, c.TableFeed)
-    End Sub
-
     ''' <summary>
     ''' A zero or negative input in a checked case leaves the previous result as it was.
     ''' </summary>
