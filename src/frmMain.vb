@@ -346,7 +346,7 @@ Public Class frmMain
                 End If
                 _Calc.CutterPitch = CDec(Val(Me.xCutterPitch.Text))
                 _Calc.CalcValue()
-                Me.xTableFeed.Text = CStr(_Calc.TableFeed)
+                Me.xTableFeed.Text = _Calc.TableFeedText
 
         End Select
 
