@@ -17,7 +17,7 @@ Public Class clsPitch
   ''' Shared factor in both scallop formulas, so the two directions stay exact inverses of each
   ''' other.
   ''' </summary>
-  Public Const CT_KeyValue As Decimal = 8
+  Public Const CT_ScalopFactor As Decimal = 8
 #End Region
 
 #Region "変数"
@@ -68,7 +68,7 @@ Public Class clsPitch
           End If
 
           '計算
-          .XYPitch = Math.Sqrt(CT_KeyValue * .CutterDia * .ScalopHeight)
+          .XYPitch = Math.Sqrt(CT_ScalopFactor * .CutterDia * .ScalopHeight)
         Case enCalcType.XYtoScalop
           '入力チェック
           If .CutterDia <= 0 Then
@@ -79,7 +79,7 @@ Public Class clsPitch
           End If
 
           '計算
-          .ScalopHeight = .XYPitch * .XYPitch / (CT_KeyValue * .CutterDia)
+          .ScalopHeight = .XYPitch * .XYPitch / (CT_ScalopFactor * .CutterDia)
         Case enCalcType.CutterPitch
           '入力チェック
           If .ToothNumber <= 0 Or .Spin <= 0 Then
