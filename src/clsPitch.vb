@@ -21,7 +21,7 @@ Public Class clsPitch
 #End Region
 
 #Region "変数"
-  Public CutterDia As Decimal
+  Public CutterRadius As Decimal
   Public ScalopHeight As Decimal
   Public XYPitch As Decimal
   Public ToothNumber As Integer
@@ -34,7 +34,7 @@ Public Class clsPitch
 #Region "初期化"
   Private Sub Initialize()
     With Me
-      .CutterDia = 0
+      .CutterRadius = 0
       .ScalopHeight = 0
       .XYPitch = 0
       .ToothNumber = 1
@@ -60,7 +60,7 @@ Public Class clsPitch
       Select Case .CalcType
         Case enCalcType.ScalopToXY
           '入力チェック
-          If .CutterDia <= 0 Then
+          If .CutterRadius <= 0 Then
             Exit Sub
           End If
           If .ScalopHeight <= 0 Then
@@ -68,10 +68,10 @@ Public Class clsPitch
           End If
 
           '計算
-          .XYPitch = Math.Sqrt(CT_ScalopFactor * .CutterDia * .ScalopHeight)
+          .XYPitch = Math.Sqrt(CT_ScalopFactor * .CutterRadius * .ScalopHeight)
         Case enCalcType.XYtoScalop
           '入力チェック
-          If .CutterDia <= 0 Then
+          If .CutterRadius <= 0 Then
             Exit Sub
           End If
           If .XYPitch <= 0 Then
@@ -79,7 +79,7 @@ Public Class clsPitch
           End If
 
           '計算
-          .ScalopHeight = .XYPitch * .XYPitch / (CT_ScalopFactor * .CutterDia)
+          .ScalopHeight = .XYPitch * .XYPitch / (CT_ScalopFactor * .CutterRadius)
         Case enCalcType.CutterPitch
           '入力チェック
           If .ToothNumber <= 0 Or .Spin <= 0 Then
@@ -130,7 +130,7 @@ Public Class clsPitch
   Public Function Clone() As clsPitch
     Dim Temp As New clsPitch
     With Me
-      Temp.CutterDia = .CutterDia
+      Temp.CutterRadius = .CutterRadius
       Temp.ScalopHeight = .ScalopHeight
       Temp.XYPitch = .XYPitch
       Temp.ToothNumber = .ToothNumber

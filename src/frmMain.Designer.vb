@@ -25,15 +25,15 @@ Partial Class frmMain
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.rbXY = New System.Windows.Forms.RadioButton()
         Me.rbScalop = New System.Windows.Forms.RadioButton()
-        Me.LbDia = New System.Windows.Forms.Label()
-        Me.xDia = New System.Windows.Forms.TextBox()
+        Me.LbRadius = New System.Windows.Forms.Label()
+        Me.xRadius = New System.Windows.Forms.TextBox()
         Me.xScalop = New System.Windows.Forms.TextBox()
         Me.LbScalop = New System.Windows.Forms.Label()
         Me.xXY = New System.Windows.Forms.TextBox()
         Me.LbXY = New System.Windows.Forms.Label()
         Me.btnCalc = New System.Windows.Forms.Button()
         Me.btnQuit = New System.Windows.Forms.Button()
-        Me.LbUnit_Dia = New System.Windows.Forms.Label()
+        Me.LbUnit_Radius = New System.Windows.Forms.Label()
         Me.LbUnit_Scalop = New System.Windows.Forms.Label()
         Me.LbUnit_XY = New System.Windows.Forms.Label()
         Me.PnPitch = New System.Windows.Forms.Panel()
@@ -78,25 +78,25 @@ Partial Class frmMain
         Me.rbScalop.Text = "XYピッチからスキャロップを計算"
         Me.rbScalop.UseVisualStyleBackColor = True
         '
-        'LbDia
+        'LbRadius
         '
-        Me.LbDia.AutoSize = True
-        Me.LbDia.Location = New System.Drawing.Point(10, 8)
-        Me.LbDia.Name = "LbDia"
-        Me.LbDia.Size = New System.Drawing.Size(53, 12)
-        Me.LbDia.TabIndex = 0
-        Me.LbDia.Text = "工具半径"
-        Me.LbDia.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LbRadius.AutoSize = True
+        Me.LbRadius.Location = New System.Drawing.Point(10, 8)
+        Me.LbRadius.Name = "LbRadius"
+        Me.LbRadius.Size = New System.Drawing.Size(53, 12)
+        Me.LbRadius.TabIndex = 0
+        Me.LbRadius.Text = "工具半径"
+        Me.LbRadius.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'xDia
+        'xRadius
         '
-        Me.xDia.ImeMode = System.Windows.Forms.ImeMode.Disable
-        Me.xDia.Location = New System.Drawing.Point(112, 5)
-        Me.xDia.MaxLength = 50
-        Me.xDia.Name = "xDia"
-        Me.xDia.Size = New System.Drawing.Size(100, 19)
-        Me.xDia.TabIndex = 1
-        Me.xDia.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.xRadius.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.xRadius.Location = New System.Drawing.Point(112, 5)
+        Me.xRadius.MaxLength = 50
+        Me.xRadius.Name = "xRadius"
+        Me.xRadius.Size = New System.Drawing.Size(100, 19)
+        Me.xRadius.TabIndex = 1
+        Me.xRadius.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'xScalop
         '
@@ -160,15 +160,15 @@ Partial Class frmMain
         Me.btnQuit.Text = "終了"
         Me.btnQuit.UseVisualStyleBackColor = True
         '
-        'LbUnit_Dia
+        'LbUnit_Radius
         '
-        Me.LbUnit_Dia.AutoSize = True
-        Me.LbUnit_Dia.Location = New System.Drawing.Point(214, 8)
-        Me.LbUnit_Dia.Name = "LbUnit_Dia"
-        Me.LbUnit_Dia.Size = New System.Drawing.Size(23, 12)
-        Me.LbUnit_Dia.TabIndex = 0
-        Me.LbUnit_Dia.Text = "mm"
-        Me.LbUnit_Dia.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.LbUnit_Radius.AutoSize = True
+        Me.LbUnit_Radius.Location = New System.Drawing.Point(214, 8)
+        Me.LbUnit_Radius.Name = "LbUnit_Radius"
+        Me.LbUnit_Radius.Size = New System.Drawing.Size(23, 12)
+        Me.LbUnit_Radius.TabIndex = 0
+        Me.LbUnit_Radius.Text = "mm"
+        Me.LbUnit_Radius.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'LbUnit_Scalop
         '
@@ -192,12 +192,12 @@ Partial Class frmMain
         '
         'PnPitch
         '
-        Me.PnPitch.Controls.Add(Me.LbDia)
+        Me.PnPitch.Controls.Add(Me.LbRadius)
         Me.PnPitch.Controls.Add(Me.LbUnit_XY)
-        Me.PnPitch.Controls.Add(Me.xDia)
+        Me.PnPitch.Controls.Add(Me.xRadius)
         Me.PnPitch.Controls.Add(Me.LbUnit_Scalop)
         Me.PnPitch.Controls.Add(Me.LbScalop)
-        Me.PnPitch.Controls.Add(Me.LbUnit_Dia)
+        Me.PnPitch.Controls.Add(Me.LbUnit_Radius)
         Me.PnPitch.Controls.Add(Me.xScalop)
         Me.PnPitch.Controls.Add(Me.LbXY)
         Me.PnPitch.Controls.Add(Me.xXY)
@@ -396,15 +396,15 @@ Partial Class frmMain
     End Sub
     Friend WithEvents rbXY As System.Windows.Forms.RadioButton
     Friend WithEvents rbScalop As System.Windows.Forms.RadioButton
-    Friend WithEvents LbDia As System.Windows.Forms.Label
-    Friend WithEvents xDia As System.Windows.Forms.TextBox
+    Friend WithEvents LbRadius As System.Windows.Forms.Label
+    Friend WithEvents xRadius As System.Windows.Forms.TextBox
     Friend WithEvents xScalop As System.Windows.Forms.TextBox
     Friend WithEvents LbScalop As System.Windows.Forms.Label
     Friend WithEvents xXY As System.Windows.Forms.TextBox
     Friend WithEvents LbXY As System.Windows.Forms.Label
     Friend WithEvents btnCalc As System.Windows.Forms.Button
     Friend WithEvents btnQuit As System.Windows.Forms.Button
-    Friend WithEvents LbUnit_Dia As System.Windows.Forms.Label
+    Friend WithEvents LbUnit_Radius As System.Windows.Forms.Label
     Friend WithEvents LbUnit_Scalop As System.Windows.Forms.Label
     Friend WithEvents LbUnit_XY As System.Windows.Forms.Label
     Friend WithEvents PnPitch As System.Windows.Forms.Panel

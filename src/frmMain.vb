@@ -15,7 +15,7 @@ Public Class frmMain
         ' This matches rbXY, which the designer checks at startup.
         Me.CalcType = clsPitch.enCalcType.ScalopToXY
 
-        Me.ActiveControl = Me.xDia
+        Me.ActiveControl = Me.xRadius
 
     End Sub
 
@@ -69,7 +69,7 @@ Public Class frmMain
             ' Focus moves to the first input of the panel that is now visible.
             Select Case value
                 Case clsPitch.enCalcType.ScalopToXY, clsPitch.enCalcType.XYtoScalop
-                    Me.ActiveControl = Me.xDia
+                    Me.ActiveControl = Me.xRadius
                 Case clsPitch.enCalcType.CutterPitch, clsPitch.enCalcType.TableFeed
                     Me.ActiveControl = Me.xSpin
             End Select
@@ -114,11 +114,11 @@ Public Class frmMain
     ''' <summary>
     ''' Selecting the whole text on focus lets a new value replace the old one when the user types.
     ''' </summary>
-    Private Sub xDia_GotFocus(sender As Object, e As EventArgs) Handles xDia.GotFocus
-        Me.xDia.SelectAll()
+    Private Sub xRadius_GotFocus(sender As Object, e As EventArgs) Handles xRadius.GotFocus
+        Me.xRadius.SelectAll()
     End Sub
 
-    Private Sub xDia_KeyDown(sender As Object, e As KeyEventArgs) Handles xDia.KeyDown
+    Private Sub xRadius_KeyDown(sender As Object, e As KeyEventArgs) Handles xRadius.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             ' Enter moves on to whichever of scalop or XY pitch is the input in the current mode.
@@ -142,7 +142,7 @@ Public Class frmMain
     Private Sub xScalop_KeyDown(sender As Object, e As KeyEventArgs) Handles xScalop.KeyDown
 
         If e.KeyCode = Keys.Enter Then
-            Me.ActiveControl = Me.xDia
+            Me.ActiveControl = Me.xRadius
         End If
 
     End Sub
@@ -157,7 +157,7 @@ Public Class frmMain
 
     Private Sub xXY_KeyDown(sender As Object, e As KeyEventArgs) Handles xXY.KeyDown
         If e.KeyCode = Keys.Enter Then
-            Me.ActiveControl = Me.xDia
+            Me.ActiveControl = Me.xRadius
         End If
     End Sub
 
@@ -236,19 +236,19 @@ Public Class frmMain
             Case clsPitch.enCalcType.ScalopToXY, clsPitch.enCalcType.XYtoScalop
                 ' The empty check comes before Val because Val("") is 0. Without it, a blank box
                 ' would get the "must be greater than 0" message instead.
-                If Trim(Me.xDia.Text).Length = 0 Then
-                    MsgBox(Me.LbDia.Text & "を入力して下さい", MsgBoxStyle.Information)
-                    Me.ActiveControl = Me.xDia
+                If Trim(Me.xRadius.Text).Length = 0 Then
+                    MsgBox(Me.LbRadius.Text & "を入力して下さい", MsgBoxStyle.Information)
+                    Me.ActiveControl = Me.xRadius
                     Exit Sub
                 End If
                 ' Val reads only the leading number, so "1.5mm" gives 1.5 and "abc" gives 0. The
                 ' <= 0 test rejects the second case.
-                If Val(Me.xDia.Text) <= 0 Then
-                    MsgBox(Me.LbDia.Text & "は0より大きな値を入力して下さい", MsgBoxStyle.Information)
-                    Me.ActiveControl = Me.xDia
+                If Val(Me.xRadius.Text) <= 0 Then
+                    MsgBox(Me.LbRadius.Text & "は0より大きな値を入力して下さい", MsgBoxStyle.Information)
+                    Me.ActiveControl = Me.xRadius
                     Exit Sub
                 End If
-                _Calc.CutterDia = CDec(Val(Me.xDia.Text))
+                _Calc.CutterRadius = CDec(Val(Me.xRadius.Text))
 
             Case clsPitch.enCalcType.CutterPitch, clsPitch.enCalcType.TableFeed
 

@@ -8,11 +8,11 @@ Public Class ClsPitchTests
     ''' </summary>
     <Fact>
     Public Sub InputsNotAboveZeroLeaveThePreviousResult()
-        Dim c As New clsPitch With {.CutterDia = 0, .ScalopHeight = 1, .XYPitch = 7}
+        Dim c As New clsPitch With {.CutterRadius = 0, .ScalopHeight = 1, .XYPitch = 7}
         c.CalcValue()
         Assert.Equal(7D, c.XYPitch)
         c.CalcType = clsPitch.enCalcType.XYtoScalop
-        c.CutterDia = 1
+        c.CutterRadius = 1
         c.XYPitch = -1
         c.CalcValue()
         Assert.Equal(1D, c.ScalopHeight)
@@ -32,10 +32,10 @@ Public Class ClsPitchTests
 
     <Fact>
     Public Sub CloneCopiesEveryFieldIntoANewObject()
-        Dim c As New clsPitch With {.CutterDia = 1, .ScalopHeight = 2, .XYPitch = 3, .ToothNumber = 4, .Spin = 5, .TableFeed = 6, .CutterPitch = 7, .CalcType = clsPitch.enCalcType.TableFeed}
+        Dim c As New clsPitch With {.CutterRadius = 1, .ScalopHeight = 2, .XYPitch = 3, .ToothNumber = 4, .Spin = 5, .TableFeed = 6, .CutterPitch = 7, .CalcType = clsPitch.enCalcType.TableFeed}
         Dim copy = CType(CType(c, ICloneable).Clone(), clsPitch)
         Assert.NotSame(c, copy)
-        Assert.Equal({1D, 2D, 3D, 4D, 5D, 6D, 7D, 3D}, {copy.CutterDia, copy.ScalopHeight, copy.XYPitch, copy.ToothNumber, copy.Spin, copy.TableFeed, copy.CutterPitch, CDec(copy.CalcType)})
+        Assert.Equal({1D, 2D, 3D, 4D, 5D, 6D, 7D, 3D}, {copy.CutterRadius, copy.ScalopHeight, copy.XYPitch, copy.ToothNumber, copy.Spin, copy.TableFeed, copy.CutterPitch, CDec(copy.CalcType)})
     End Sub
 
 End Class

@@ -64,14 +64,14 @@ Public Class FormTests
         Assert.True(seen.rbXY.Checked)
         Assert.True(seen.PnPitch.Visible)
         Assert.False(seen.PnTooth.Visible)
-        Assert.Same(seen.xDia, active)
+        Assert.Same(seen.xRadius, active)
         Assert.True(quitClosed)
     End Sub
 
     <Fact>
     Public Sub ScallopGivesXYPitch()
         Using f = OpenForm()
-            f.xDia.Text = "5"
+            f.xRadius.Text = "5"
             f.xScalop.Text = "0.01"
             Assert.Equal("", Calc(f))
             Assert.Equal("0.632", f.xXY.Text)
@@ -82,7 +82,7 @@ Public Class FormTests
     Public Sub XYPitchGivesScallop()
         Using f = OpenForm()
             f.rbScalop.PerformClick()
-            f.xDia.Text = "5"
+            f.xRadius.Text = "5"
             f.xXY.Text = "1"
             Assert.Equal("", Calc(f))
             Assert.Equal("0.025", f.xScalop.Text)
@@ -116,7 +116,7 @@ Public Class FormTests
     <Fact>
     Public Sub ChoosingAModeShowsItsPanelAndClearsTheResults()
         Using f = OpenForm()
-            f.xDia.Text = "5"
+            f.xRadius.Text = "5"
             f.xScalop.Text = "0.01"
             Calc(f)
 
@@ -124,7 +124,7 @@ Public Class FormTests
             Assert.True(f.xXY.Enabled)
             Assert.False(f.xScalop.Enabled)
             Assert.Equal("", f.xScalop.Text)
-            Assert.Same(f.xDia, f.ActiveControl)
+            Assert.Same(f.xRadius, f.ActiveControl)
 
             f.rbTooth.PerformClick()
             Assert.True(f.PnTooth.Visible)
@@ -147,12 +147,12 @@ Public Class FormTests
     Public Sub PitchInputsAreCheckedInOrder()
         Using f = OpenForm()
             Assert.Equal("工具半径を入力して下さい", Calc(f))
-            f.xDia.Text = "abc"
+            f.xRadius.Text = "abc"
             Assert.Equal("工具半径は0より大きな値を入力して下さい", Calc(f))
-            Assert.Same(f.xDia, f.ActiveControl)
+            Assert.Same(f.xRadius, f.ActiveControl)
 
             ' Val reads the leading number, so a unit after it passes.
-            f.xDia.Text = "5mm"
+            f.xRadius.Text = "5mm"
             Assert.Equal("スキャロップを入力して下さい", Calc(f))
             f.xScalop.Text = "-0.01"
             Assert.Equal("スキャロップは0より大きな値を入力して下さい", Calc(f))
@@ -160,7 +160,7 @@ Public Class FormTests
             Assert.Equal("", f.xXY.Text)
 
             f.rbScalop.PerformClick()
-            f.xDia.Text = "5"
+            f.xRadius.Text = "5"
             Assert.Equal("XYピッチを入力して下さい", Calc(f))
             Assert.Same(f.xXY, f.ActiveControl)
         End Using
@@ -193,12 +193,12 @@ Public Class FormTests
     <Fact>
     Public Sub EnterMovesBetweenTheInputsAndFocusSelectsTheText()
         Using f = OpenForm()
-            PressEnter(f.xDia)
+            PressEnter(f.xRadius)
             Assert.Same(f.xScalop, f.ActiveControl)
             PressEnter(f.xScalop)
-            Assert.Same(f.xDia, f.ActiveControl)
+            Assert.Same(f.xRadius, f.ActiveControl)
             f.rbScalop.PerformClick()
-            PressEnter(f.xDia)
+            PressEnter(f.xRadius)
             Assert.Same(f.xXY, f.ActiveControl)
 
             f.rbTooth.PerformClick()
